@@ -81,12 +81,18 @@ Partial Public Class Window1
     '''<remarks></remarks>
     Friend WithEvents myDataGrid As Microsoft.Windows.Controls.DataGrid
     
+    '''<summary>
+    '''uxList Name Field
+    '''</summary>
+    '''<remarks></remarks>
+    Friend WithEvents uxList As System.Windows.Controls.ListBox
+    
     Private _contentLoaded As Boolean
     
     '''<summary>
     '''InitializeComponent
     '''</summary>
-    <Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+    <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Public Sub InitializeComponent() Implements System.Windows.Markup.IComponentConnector.InitializeComponent
         If _contentLoaded Then
             Return
@@ -96,7 +102,7 @@ Partial Public Class Window1
         System.Windows.Application.LoadComponent(Me, resourceLocater)
     End Sub
     
-    <Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+    <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Sub System_Windows_Markup_IComponentConnector_Connect(ByVal connectionId As Integer, ByVal target As Object) Implements System.Windows.Markup.IComponentConnector.Connect
         If (connectionId = 1) Then
             
@@ -198,6 +204,10 @@ Partial Public Class Window1
         End If
         If (connectionId = 19) Then
             Me.myDataGrid = CType(target,Microsoft.Windows.Controls.DataGrid)
+            Return
+        End If
+        If (connectionId = 20) Then
+            Me.uxList = CType(target,System.Windows.Controls.ListBox)
             Return
         End If
         Me._contentLoaded = true

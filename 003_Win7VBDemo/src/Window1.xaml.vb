@@ -4,7 +4,7 @@ Imports Microsoft.WindowsAPICodePack.Taskbar
 Class Window1
     Private oImage As New ImageData
 
-    Private Sub Window_Loaded(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs)
+    Private Sub Window_Loaded(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs) Handles Me.Loaded
 
         Dim oAlbums = oImage.GetAlbums
         AddTaskList(oAlbums)
@@ -12,7 +12,7 @@ Class Window1
 
     End Sub
 
-    Private Sub AddTaskList(ByVal a)
+    Private Sub AddTaskList(ByVal a As IEnumerable(Of Album))
         Me.uxList.ItemsSource = a
         ' Only the first album's ImagePath is used for the overlay; with no albums, Nothing is
         ' passed.
