@@ -12,11 +12,11 @@ Class Window1
 
     End Sub
 
-    Private Sub AddTaskList(ByVal a As IEnumerable(Of Album))
-        Me.uxList.ItemsSource = a
+    Private Sub AddTaskList(ByVal albums As IEnumerable(Of Album))
+        Me.uxList.ItemsSource = albums
         ' Only the first album's ImagePath is used for the overlay; with no albums, Nothing is
         ' passed.
-        TaskbarManager.Instance.SetOverlayIcon((From c In a
+        TaskbarManager.Instance.SetOverlayIcon((From c In albums
                             Select c.ImagePath).FirstOrDefault, "")
     End Sub
 
