@@ -74,7 +74,7 @@ Public Class Album
     Public Sub New()
         MyBase.New()
         Me._PictureMetadatas = New EntitySet(Of PictureMetadata)(AddressOf Me.attach_PictureMetadatas, AddressOf Me.detach_PictureMetadatas)
-        Me._User = CType(Nothing, EntityRef(Of User))
+        Me._User = New EntityRef(Of User)()
     End Sub
 
     <ColumnAttribute(Storage:="_Id", AutoSync:=AutoSync.OnInsert, DbType:="Int NOT NULL IDENTITY", IsPrimaryKey:=True, IsDbGenerated:=True)> _
